@@ -30,6 +30,7 @@ Public Class Form検索
         reset_Cmb検索語("")
         Cmb検索語.Focus()
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
+        MyBase.Show(Owner)
     End Function
 
     ''' <summary>

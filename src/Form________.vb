@@ -3,6 +3,7 @@ Public Class Form物理チェック一覧
     Public Overloads Function ShowDialog(ByVal Owner As IWin32Window, ByVal i箱() As Integer, ByVal i選項(,) As Integer) As DialogResult
         set_listAll(i箱, i選項)
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
+        MyBase.Show(Owner)
     End Function
 
     Private Sub set_listAll(ByVal i箱() As Integer, ByVal i選項(,) As Integer)

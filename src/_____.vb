@@ -529,8 +529,8 @@ Partial Public Class Formプロパティ
     End Sub
 
     ''' <summary>
-    ''' Splits cdt on CRLF and returns the number of pieces. "A" &amp; vbCrLf &amp; "B" gives "A",
-    ''' "B" (2). A trailing CRLF adds no empty piece. Empty input returns 0 and leaves ca unset.
+    ''' Splits cdt on CRLF or LF, whichever comes first, and returns the number of pieces. "A" &amp;
+    ''' vbCrLf &amp; "B" gives "A", "B" (2). A trailing line end adds no empty piece. Empty input returns 0 and leaves ca unset.
     ''' </summary>
     Private Function iget_文字(ByVal cdt As String, ByRef ca() As String) As Integer
         Dim spstat As Integer
@@ -544,7 +544,7 @@ Partial Public Class Formプロパティ
 
             spa = InStr(cdt, vbCrLf)
             spstat = InStr(cdt, vbLf)
-            If spa > spstat And spstat > 0 Then
+            If (spa > spstat Or spa = 0) And spstat > 0 Then
                 spa = spstat
                 spstat = 0
             Else
@@ -552,7 +552,7 @@ Partial Public Class Formプロパティ
             End If
             If spa > 0 Then
 
-                ca(n) = cdt.Substring(0, spa - spstat)
+                ca(n) = cdt.Substring(0, spa - 1)
                 cdt = cdt.Substring(spa + spstat)
                 cl = cl - spa - spstat
             Else
