@@ -116,10 +116,10 @@ Public Class ICATer
     Const c_頁幅 As Integer = 1069
     Const c_頁高 As Integer = 727
 
-    Dim i選択箱 As Integer
-    Dim i選択側 As Integer
-    Dim i選択細 As Integer = -1
-    Dim i選択メモ As Integer
+    Friend i選択箱 As Integer
+    Friend i選択側 As Integer
+    Friend i選択細 As Integer = -1
+    Friend i選択メモ As Integer
     Dim i移動箱 As Integer
     Dim p移動 As Point
     Dim pr_頁 As New List(Of Point)

@@ -66,3 +66,22 @@ Module 共通
         Return f.n_箱
     End Function
 End Module
+
+Module 入力
+    ''' <summary>
+    ''' Answers the next InputBox with c and OK, once it is up.
+    ''' </summary>
+    Sub answer_InputBox(ByVal c As String)
+        Dim h As EventHandler = Nothing
+        h = Sub(s, e)
+                Dim fm As Form = Application.OpenForms(Application.OpenForms.Count - 1)
+                If Not fm.Modal Then Exit Sub
+                RemoveHandler Application.Idle, h
+                For Each ctl As Control In fm.Controls
+                    If TypeOf ctl Is TextBox Then ctl.Text = c
+                Next
+                fm.AcceptButton.PerformClick()
+            End Sub
+        AddHandler Application.Idle, h
+    End Sub
+End Module
