@@ -69,9 +69,9 @@ End Module
 
 Module 入力
     ''' <summary>
-    ''' Answers the next InputBox with c and OK, once it is up.
+    ''' Answers the next InputBox or message box with c and OK, once it is up.
     ''' </summary>
-    Sub answer_InputBox(ByVal c As String)
+    Sub answer_InputBox(Optional ByVal c As String = "")
         Dim h As EventHandler = Nothing
         h = Sub(s, e)
                 Dim fm As Form = Application.OpenForms(Application.OpenForms.Count - 1)
