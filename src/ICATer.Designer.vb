@@ -45,6 +45,10 @@ Partial Class ICATer
         Me.Picture図.Name = "Picture図"
         Me.Picture図.Size = New System.Drawing.Size(1200, 900)
         '
+        'PrintPreviewDialog1
+        '
+        Me.PrintPreviewDialog1.ClientSize = New System.Drawing.Size(800, 700)
+        '
         'ICATer
         '
         Me.ClientSize = New System.Drawing.Size(1000, 700)

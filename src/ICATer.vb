@@ -112,9 +112,9 @@ Public Class ICATer
     Public map_列 As Integer
 
     Const c_行高 As Integer = 16
-    ' A page is A4 landscape with half-inch margins; one diagram pixel prints as 1/100 inch at 100%.
-    Const c_頁幅 As Integer = 1069
-    Const c_頁高 As Integer = 727
+    ' A page is A4 with half-inch margins; one diagram pixel prints as 1/100 inch at 100%.
+    Const c_頁幅 As Integer = 727
+    Const c_頁高 As Integer = 1069
 
     Friend i選択箱 As Integer
     Friend i選択側 As Integer
@@ -725,7 +725,6 @@ Public Class ICATer
         End If
         With PrintDocument1.DefaultPageSettings
             .PaperSize = New Printing.PaperSize("A4", 827, 1169)
-            .Landscape = True
             .Margins = New Printing.Margins(50, 50, 50, 50)
         End With
         If dr = DialogResult.Yes Then
@@ -741,17 +740,19 @@ Public Class ICATer
     End Sub
 
     ''' <summary>
-    ''' One page a tile: what tile pr_頁(pr_ix) covers of the diagram, at zoom Pfacter.
+    ''' One page a tile: what tile pr_頁(pr_ix) covers of the diagram, at zoom Pfacter. The tile is drawn
+    ''' on a bitmap at twice the print resolution and placed on the page, since under Mono text drawn
+    ''' straight on a printer's page lands away from its place.
     ''' </summary>
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Dim p As Point = pr_頁(pr_ix)
-        With e.Graphics
-            .SetClip(New RectangleF(e.MarginBounds.X, e.MarginBounds.Y, c_頁幅, c_頁高))
-            .TranslateTransform(e.MarginBounds.X, e.MarginBounds.Y)
-            .ScaleTransform(S_印刷.Pfacter, S_印刷.Pfacter)
-            .TranslateTransform(-p.X * iget_iサイズ(0), -p.Y * iget_iサイズ(1))
-        End With
-        draw_図(e.Graphics, S_印刷.b白黒, False)
+        Using bmp As New Bitmap(c_頁幅 * 2, c_頁高 * 2), g As Graphics = Graphics.FromImage(bmp)
+            g.Clear(Color.White)
+            g.ScaleTransform(2 * S_印刷.Pfacter, 2 * S_印刷.Pfacter)
+            g.TranslateTransform(-p.X * iget_iサイズ(0), -p.Y * iget_iサイズ(1))
+            draw_図(g, S_印刷.b白黒, False)
+            e.Graphics.DrawImage(bmp, e.MarginBounds.X, e.MarginBounds.Y, c_頁幅, c_頁高)
+        End Using
         pr_ix = pr_ix + 1
         e.HasMorePages = pr_ix < pr_頁.Count
     End Sub
