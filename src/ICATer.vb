@@ -718,6 +718,7 @@ Public Class ICATer
             Next
         Next
         If pr_頁.Count = 0 Then Exit Sub
+        PrintDocument1.PrinterSettings = New Printing.PrinterSettings()
         If b_PDF印刷 Then
             For Each c As String In Printing.PrinterSettings.InstalledPrinters
                 If c.Contains("PDF") Then PrintDocument1.PrinterSettings.PrinterName = c

@@ -44,6 +44,30 @@ Public Class PrintTests
                      End Sub)
         f.Menu印刷.PerformClick()
         Assert.Equal(3, pc.GetPreviewPageInfo().Length)
+
+        on_Shown(fp, Sub()
+                         fp.RBtn_全選択.Checked = True
+                         fp.RBtn_PDF.Checked = True
+                         f.b_map印刷(0, 1) = False
+                         fp.BtnOK.PerformClick()
+                     End Sub)
+        f.Menu印刷.PerformClick()
+        Assert.Equal(4, pc.GetPreviewPageInfo().Length)
+        Assert.Contains("PDF", f.PrintDocument1.PrinterSettings.PrinterName)
+
+        Dim n頁 As Integer = 0
+        AddHandler f.PrintDocument1.PrintPage, Sub() n頁 += 1
+        on_Shown(fp, Sub()
+                         fp.RBtn_全選択.Checked = True
+                         f.b_map印刷(1, 0) = False
+                         fp.Btnプレビュー.PerformClick()
+                     End Sub)
+        on_Shown(f.PrintPreviewDialog1, Sub()
+                                            f.PrintPreviewDialog1.PrintPreviewControl.Refresh()
+                                            f.PrintPreviewDialog1.Close()
+                                        End Sub)
+        f.Menu印刷.PerformClick()
+        Assert.Equal(3, n頁)
     End Sub
 
     <Fact>
