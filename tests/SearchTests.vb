@@ -43,11 +43,19 @@ Public Class SearchTests
         raise_Click(fs.ListV検索)
         Assert.Equal({0, 1}, {f.i選択箱, f.i選択メモ})
 
+        Dim p As New Point(f.S_箱(1).x + 5, f.S_箱(1).y + 5)
+        raise_Mouse(f.Picture図, "MouseDown", p)
+        raise_Mouse(f.Picture図, "MouseMove", New Point(1505, 1205))
+        raise_Mouse(f.Picture図, "MouseUp", New Point(1505, 1205))
+        f.Panel図.AutoScrollPosition = Point.Empty
         fs.Cmb検索語.Text = "単価"
         fs.Btn検索.PerformClick()
         fs.ListV検索.Items(0).Selected = True
         raise_Click(fs.ListV検索)
         Assert.Equal({1, 1, 0}, {f.i選択箱, f.i選択側, f.i選択細})
+        Dim r As Rectangle = f.get_箱枠(1)
+        r.Offset(f.Panel図.AutoScrollPosition)
+        Assert.True(f.Panel図.ClientRectangle.Contains(r), r.ToString())
     End Sub
 
     <Fact>
