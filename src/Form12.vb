@@ -249,7 +249,7 @@ Public Class FormアトリビュートL
 
     Private Sub Txtサイズ_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Txtサイズ.TextChanged
         ' Empty or non-numeric text, for example "12a", stores 0. The value goes directly into
-        ' S_属性, so it stays changed even if the dialog is cancelled.
+        ' S_属性, so the caller puts the master back when the dialog is cancelled.
         If Integer.TryParse(Txtサイズ.Text, iサイズ) Then
         Else
             iサイズ = 0
