@@ -298,17 +298,28 @@ Public Class ICATer
     End Sub
 
     ''' <summary>
+    ''' The frames of every valid box and memo.
+    ''' </summary>
+    Private Function get_枠一覧() As List(Of Rectangle)
+        Dim c As New List(Of Rectangle)
+        For i As Integer = 1 To n_箱
+            If S_箱(i).b有効 Then c.Add(get_箱枠(i))
+        Next
+        For i As Integer = 1 To n_メモ
+            If S_メモ(i).b有効 Then c.Add(get_メモ枠(i))
+        Next
+        Return c
+    End Function
+
+    ''' <summary>
     ''' The extent of every valid box and memo, right and bottom.
     ''' </summary>
     Private Function get_図範囲() As Point
-        Dim p As New Point(0, 0)
-        For i As Integer = 1 To n_箱
-            If S_箱(i).b有効 Then p = New Point(Math.Max(p.X, get_箱枠(i).Right), Math.Max(p.Y, get_箱枠(i).Bottom))
+        Dim r As Rectangle = Rectangle.Empty
+        For Each w As Rectangle In get_枠一覧()
+            r = Rectangle.Union(r, w)
         Next
-        For i As Integer = 1 To n_メモ
-            If S_メモ(i).b有効 Then p = New Point(Math.Max(p.X, get_メモ枠(i).Right), Math.Max(p.Y, get_メモ枠(i).Bottom))
-        Next
-        Return p
+        Return New Point(r.Right, r.Bottom)
     End Function
 
     Private Sub redraw_図()
@@ -322,18 +333,12 @@ Public Class ICATer
     ''' pixels clear of every box and memo.
     ''' </summary>
     Private Function get_空き位置(ByVal sz As Size) As Point
+        Dim 枠 As List(Of Rectangle) = get_枠一覧()
         Dim y As Integer = 20
         Do
             For x As Integer = 20 To 820 Step 200
                 Dim r As New Rectangle(x - 20, y - 20, sz.Width + 40, sz.Height + 40)
-                Dim b重なり As Boolean = False
-                For i As Integer = 1 To n_箱
-                    If S_箱(i).b有効 AndAlso get_箱枠(i).IntersectsWith(r) Then b重なり = True
-                Next
-                For i As Integer = 1 To n_メモ
-                    If S_メモ(i).b有効 AndAlso get_メモ枠(i).IntersectsWith(r) Then b重なり = True
-                Next
-                If Not b重なり Then Return New Point(x, y)
+                If Not 枠.Exists(Function(w) w.IntersectsWith(r)) Then Return New Point(x, y)
             Next
             y = y + 40
         Loop
