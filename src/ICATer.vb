@@ -734,8 +734,11 @@ Public Class ICATer
             .Margins = New Printing.Margins(50, 50, 50, 50)
         End With
         If dr = DialogResult.Yes Then
+            ' Mono's preview leaves its own controller on the document, so later prints would only preview.
+            Dim pc As Printing.PrintController = PrintDocument1.PrintController
             PrintPreviewDialog1.Document = PrintDocument1
             PrintPreviewDialog1.ShowDialog(Me)
+            PrintDocument1.PrintController = pc
         Else
             PrintDocument1.Print()
         End If

@@ -68,6 +68,13 @@ Public Class PrintTests
                                         End Sub)
         f.Menu印刷.PerformClick()
         Assert.Equal(3, n頁)
+
+        on_Shown(fp, Sub()
+                         f.b_map印刷(1, 0) = False
+                         fp.BtnOK.PerformClick()
+                     End Sub)
+        f.Menu印刷.PerformClick()
+        Assert.Equal(3, pc.GetPreviewPageInfo().Length)
     End Sub
 
     <Fact>
