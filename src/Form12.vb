@@ -36,9 +36,10 @@ Public Class FormアトリビュートL
         c備考 = ICATer.S_属性(i細属性.No属性).c備考
         iサイズ = ICATer.S_属性(i細属性.No属性).iサイズ
         i少数桁 = ICATer.S_属性(i細属性.No属性).i少数桁
+        ' Setting Txt名称 fires its TextChanged handler, and a b同物理 left over from an earlier
+        ' showing would copy the logical name over the physical one, so it is cleared first.
+        b同物理 = False
         Txt名称.Text = c属性名
-        ' Must come after Txt名称 is set. Setting Txt名称 fires its TextChanged handler, and a b同物理
-        ' left over from an earlier showing would copy the logical name over the physical one.
         Txt物理.Text = w細属性.c物理名称
 
         ' While both names match, edits to the logical name are copied into the physical name.

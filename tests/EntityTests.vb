@@ -77,6 +77,15 @@ Public Class 箱属性Tests
         raise_Mouse(f.Picture図, "MouseDoubleClick", New Point(r.X + 5, r.Bottom - 5), 2)
         Assert.Equal("名前", f.S_属性(no).c属性名)
         Assert.Equal(40, f.S_属性(no).iサイズ)
+
+        ' The last showing ended with equal names; a detail whose physical name differs keeps it.
+        f.S_箱(1).R_細属性(0).c物理名称 = "NAME"
+        on_Shown(fa, Sub()
+                         fa.Txt備考.Text = "備考"
+                         fa.BtnOK.PerformClick()
+                     End Sub)
+        raise_Mouse(f.Picture図, "MouseDoubleClick", New Point(r.X + 5, r.Bottom - 5), 2)
+        Assert.Equal("NAME", f.S_箱(1).R_細属性(0).c物理名称)
     End Sub
 
     <Fact>
