@@ -31,6 +31,7 @@ Public Class Form検索
         Cmb検索語.Focus()
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
         MyBase.Show(Owner)
+        Show = Me.DialogResult
     End Function
 
     ''' <summary>

@@ -4,6 +4,7 @@ Public Class Form物理チェック一覧
         set_listAll(i箱, i選項)
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
         MyBase.Show(Owner)
+        ShowDialog = Me.DialogResult
     End Function
 
     Private Sub set_listAll(ByVal i箱() As Integer, ByVal i選項(,) As Integer)
