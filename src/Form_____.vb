@@ -26,12 +26,8 @@ Public Class Formサブセット
 
         ' Set directly because checking an already-checked button raises no CheckedChanged, and a
         ' reused form would otherwise keep old values.
-        isb_先 = 0
-        isb_後 = 2
         bsb_クリップ = True
         Me.Radioクリップ.Checked = True
-        ' Index 1 is the item "2"; the SelectedIndexChanged handler copies it into isb_箱数.
-        Me.Combo箱数.SelectedIndex = 1
         If Not b同違 Then
             Me.Radio相違.Checked = True
         Else
@@ -52,7 +48,7 @@ Public Class Formサブセット
             Me.List区分.Items.AddRange(cnm)
         End If
 
-        ' When True, the box count and layout stay as last set; otherwise the layout returns to
+        ' When True, the box count and layout stay as last set; otherwise they return to 2 and
         ' 縦型.
         If bプロパティ Then
             Me.Combo箱数.Enabled = False
@@ -63,6 +59,11 @@ Public Class Formサブセット
             Me.Radio右.Enabled = True
             Me.Radio下.Enabled = True
             Me.Radio右.Checked = True
+            ' Set directly, as above.
+            isb_先 = 0
+            isb_後 = 2
+            ' Index 1 is the item "2"; the SelectedIndexChanged handler copies it into isb_箱数.
+            Me.Combo箱数.SelectedIndex = 1
         End If
 
         Return MyBase.ShowDialog(Owner)

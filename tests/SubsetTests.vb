@@ -49,6 +49,11 @@ Public Class SubsetTests
         Assert.True(f.bexist_箱関係(1, 11))
         Assert.False(f.bexist_箱関係(2, 11))
         Assert.False(f.bexist_箱関係(1, 12))
+
+        ' Run again on the same parent: the locked count and layout stay as last chosen.
+        Dim i選択() As Integer = Nothing
+        run_サブセット(f, 1, Sub(fs) i選択 = {fs.isb_先, fs.isb_後, fs.isb_箱数, fs.Combo箱数.SelectedIndex})
+        Assert.Equal({0, 2, 3, 2}, i選択)
     End Sub
 
     <Fact>
@@ -64,11 +69,14 @@ Public Class SubsetTests
         Assert.True(f.S_箱(2).y > f.get_箱枠(1).Bottom And f.S_箱(3).y = f.S_箱(2).y And f.S_箱(3).x > f.get_箱枠(2).Right)
         Assert.Equal({3, 1}, {f.S_関係(1).i親辺, f.S_関係(1).i子辺})
 
+        Dim i選択() As Integer = Nothing
         run_サブセット(f, 1, Sub(fs)
+                                   i選択 = {fs.isb_先, fs.isb_後, fs.isb_箱数}
                                    Assert.False(fs.Combo箱数.Enabled)
                                    fs.Radio相違.Checked = True
                                    fs.Text区分根拠.Text = "法人格"
                                End Sub)
+        Assert.Equal({3, 1, 2}, i選択)
         Assert.Equal(3, f.n_箱)
         Assert.Equal(2, f.n_関係)
         Assert.Equal("法人格", f.S_箱(1).c区分根拠)
