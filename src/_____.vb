@@ -188,13 +188,13 @@ Partial Public Class Formプロパティ
         BtnOK.Enabled = True
         BtnCANCEL2.Enabled = True
         If mode = Formプロパティ.m_タイプ変更 Then
-            Textメモ.Focus()
+            Me.ActiveControl = Textメモ
         ElseIf mode = Formプロパティ.m_アイデンティファイア Then
-            Txtアイデン.Focus()
+            Me.ActiveControl = Txtアイデン
         ElseIf mode = Formプロパティ.m_新規 Then
-            Txt名称.Focus()
+            Me.ActiveControl = Txt名称
         Else
-            Textメモ.Focus()
+            Me.ActiveControl = Textメモ
         End If
         Return MyBase.ShowDialog(Owner)
     End Function
