@@ -208,6 +208,12 @@ Public Class Form印刷
                 End If
             Next
         End With
+        pn_枠.Dispose()
+        pn_箱.Dispose()
+        brush枠線.Dispose()
+        brush白.Dispose()
+        brushC.Dispose()
+        Font.Dispose()
         e.Dispose()
 
     End Sub
