@@ -253,6 +253,7 @@ Public Class ICATer
     Private Sub draw_図(ByVal g As Graphics, ByVal b白黒 As Boolean, ByVal b選択 As Boolean)
         Dim Pts() As Long = Nothing, Pts2() As Long = Nothing, nPts As Integer
         Dim fnt As New Font(Font, FontStyle.Bold)
+        Dim pn選択 As New Pen(Color.Red, 3)
         For i As Integer = 1 To n_関係
             For Each b As Boolean In {False, True}
                 If bget_pr_Pt(i, 1, Pts, Pts2, nPts, b) Then
@@ -266,7 +267,9 @@ Public Class ICATer
             If S_箱(i).b有効 Then
                 Dim r As Rectangle = get_箱枠(i)
                 With S_箱(i)
-                    g.FillRectangle(If(b白黒, Brushes.White, New SolidBrush(get_色(.iタイプ))), r)
+                    Using br As New SolidBrush(If(b白黒, Color.White, get_色(.iタイプ)))
+                        g.FillRectangle(br, r)
+                    End Using
                     If b選択 And i = i選択箱 And i選択細 >= 0 Then
                         g.FillRectangle(Brushes.Yellow, r.X, iget_行Y(i, i選択側, i選択細), r.Width, c_行高)
                     End If
@@ -280,17 +283,19 @@ Public Class ICATer
                         g.DrawString(cget_細名(.R_細属性(k)), Font, Brushes.Black, r.X + 4, iget_行Y(i, 1, k) + 1)
                     Next
                 End With
-                g.DrawRectangle(If(b選択 And i = i選択箱, New Pen(Color.Red, 3), Pens.Black), r)
+                g.DrawRectangle(If(b選択 And i = i選択箱, pn選択, Pens.Black), r)
             End If
         Next
         For i As Integer = 1 To n_メモ
             If S_メモ(i).b有効 Then
                 Dim r As Rectangle = get_メモ枠(i)
                 g.FillRectangle(If(b白黒, Brushes.White, Brushes.LightYellow), r)
-                g.DrawRectangle(If(b選択 And i = i選択メモ, New Pen(Color.Red, 3), Pens.Gray), r)
+                g.DrawRectangle(If(b選択 And i = i選択メモ, pn選択, Pens.Gray), r)
                 g.DrawString(S_メモ(i).cメモ, Font, Brushes.Black, r.X + 6, r.Y + 4)
             End If
         Next
+        fnt.Dispose()
+        pn選択.Dispose()
     End Sub
 
     Private Sub Picture図_Paint(ByVal sender As Object, ByVal e As PaintEventArgs) Handles Picture図.Paint
