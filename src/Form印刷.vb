@@ -138,13 +138,8 @@ Public Class Form印刷
         Dim pn_枠 As New Pen(Color.Black, 1)
         Dim pn_箱 As New Pen(Color.Black, 1)
         Dim brush枠線 As SolidBrush
-        Dim brush白 As SolidBrush
-        Dim Font As New Font("Arial", 9, FontStyle.Bold)
-        Dim brushC As SolidBrush
         pn_枠.DashStyle = Drawing2D.DashStyle.Dash
         brush枠線 = New SolidBrush(Color.SkyBlue)
-        brush白 = New SolidBrush(Color.Snow)
-        brushC = New SolidBrush(Color.FromArgb(&H80, Color.Black))
         Dim x1 As Long
         Dim y1 As Long
         Dim wd As Integer
@@ -211,9 +206,6 @@ Public Class Form印刷
         pn_枠.Dispose()
         pn_箱.Dispose()
         brush枠線.Dispose()
-        brush白.Dispose()
-        brushC.Dispose()
-        Font.Dispose()
         e.Dispose()
 
     End Sub

@@ -4,8 +4,6 @@ Public Class Form検索
 
     Public s箱 As New ICATer.S箱
 
-    Dim idx As Integer
-
     ''' <summary>
     ''' The LR column text doubles as the row kind. ListV検索_Click routes clicks on cc_AT, cc_ID and
     ''' cc_RU, so changing these strings changes how clicks are handled.
@@ -208,7 +206,7 @@ Public Class Form検索
                             ' so No "0" marks a memo row for ListV検索_Click. 属性区分 is left empty
                             ' because that branch never reads it.
                             Me.set_list1(i, ICATer.S_メモ(i属性).cメモ, _
-                                                ICATer.S_メモ(i属性).cメモ, CStr(i属性), Me.cc_MM, CStr(0), "")
+                                                ICATer.S_メモ(i属性).cメモ, CStr(i属性), Me.cc_MM, "0", "")
                         End If
                     End If
                 Next
@@ -272,8 +270,6 @@ Public Class Form検索
     End Sub
 
     Private Sub ListV検索_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListV検索.Click
-
-        Dim bLR As Boolean = False
 
         ' Every selected row is opened in turn.
         For Each lvi As ListViewItem In ListV検索.SelectedItems

@@ -66,7 +66,6 @@ Public Class Form物理チェック一覧
     End Sub
 
     Private Sub ListV検索_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListV検索.Click
-        Dim bチェック As Boolean = False
         For Each s As ListViewItem In ListV検索.SelectedItems
             ' Column 4 holds the box ID. A row with ID 0 goes to the memo search instead of a box.
             If s.SubItems(4).Text = "0" Then
