@@ -111,7 +111,7 @@ Public Class FormアトリビュートL
     Private Sub Txt名称_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Txt名称.TextChanged
         c属性名 = Txt名称.Text
         If b同物理 = True Then
-            Txt物理.Text = Txt名称.Text()
+            Txt物理.Text = Txt名称.Text
         End If
         BtnOK.Enabled = True
         AcceptButton = BtnOK
